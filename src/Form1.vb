@@ -12,7 +12,7 @@ Public Class Form1
     Sub start()
         Try
             Dim fbd As New FolderBrowserDialog
-            fbd.ShowDialog()
+            If fbd.ShowDialog() <> DialogResult.OK Then Exit Sub
             Dim selectedFolder As Object
 
             selectedFolder = fbd.SelectedPath & "\"
@@ -125,7 +125,7 @@ Public Class Form1
                 For j As Integer = 1 To Len(txlen)
                     ' Each character code is raised by 8. For example, "A" (65) becomes "I" (73),
                     ' and CR/LF (13/10) become 21/18.
-                    res1 = res1 & ChrW(Asc(Mid(txlen, j, 1)) + 8)
+                    res1 = res1 & ChrW(AscW(Mid(txlen, j, 1)) + 8)
 
                 Next
 

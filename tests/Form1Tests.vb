@@ -88,6 +88,10 @@ Public Class Form1Tests
             form.ListBox1.Items.Clear()
             Drive(AddressOf form.DurchführenToolStripMenuItem.PerformClick, root)
             Assert.Equal(items.Take(21), Report(form).Take(21))
+
+            ' Cancelled: no folder is walked and the list stays as it was.
+            Drive(AddressOf form.ToolStripSplitButton1.PerformButtonClick, "")
+            Assert.Equal(items.Take(21), Report(form).Take(21))
         End Using
     End Sub
 
@@ -95,6 +99,7 @@ Public Class Form1Tests
     Sub SaveWritesTheReportWithEveryCharacterCodeRaisedByEight()
         Dim folder = NewFolder()
         Dim file = IO.Path.Combine(folder, "liste.wiv")
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Kosten €"))
         Using form = New StartProbe().OpenMainForm()
             Drive(AddressOf form.DurchführenToolStripMenuItem.PerformClick, folder)
             Dim messages = Drive(AddressOf form.SpeichernToolStripMenuItem.PerformClick, file)
