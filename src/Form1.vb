@@ -104,13 +104,13 @@ Public Class Form1
 
     Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem.Click
         Try
-            Dim x As New SaveFileDialog
-            x.Filter = "WIV|*.wiv"
-            x.Title = "Speicher deine Aufstellung:"
-            x.ShowDialog()
+            Dim sfd As New SaveFileDialog
+            sfd.Filter = "WIV|*.wiv"
+            sfd.Title = "Speicher deine Aufstellung:"
+            sfd.ShowDialog()
 
 
-            If x.FileName <> "" Then
+            If sfd.FileName <> "" Then
                 Dim i As Object
                 Dim tx As Object = ""
                 i = 0
@@ -120,16 +120,15 @@ Public Class Form1
 
                     i = i + 1
                 Loop
-                Dim res1 As Object = ""
-                Dim txlen As String = tx
-                For j As Integer = 1 To Len(txlen)
+                Dim encoded As Object = ""
+                For j As Integer = 1 To Len(tx)
                     ' Each character code is raised by 8. For example, "A" (65) becomes "I" (73),
                     ' and CR/LF (13/10) become 21/18.
-                    res1 = res1 & ChrW(AscW(Mid(txlen, j, 1)) + 8)
+                    encoded = encoded & ChrW(AscW(Mid(tx, j, 1)) + 8)
 
                 Next
 
-                My.Computer.FileSystem.WriteAllText(x.FileName, res1, False)
+                My.Computer.FileSystem.WriteAllText(sfd.FileName, encoded, False)
                 MsgBox("Gespeichert!" & vbNewLine & "(Um die Datei zu lesen ist BlackOutText von DordaDex-Produkte nötig!)", MsgBoxStyle.Information)
             End If
         Catch ex As Exception
