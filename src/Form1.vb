@@ -57,7 +57,7 @@ Public Class Form1
 
                         ' Only bare names are stored, so identical names from different folders
                         ' are listed and counted more than once.
-                        ListBox3.Items.Add(Files(j).Name.ToString)
+                        ListBox3.Items.Add(Files(j).Name)
                     Next
 
                 Catch ex As Exception
